@@ -19,7 +19,7 @@ Partial Public Class frmMain
             totEmails = 0
             unqEmails = 0
             If client Is Nothing Then
-                client = New ImapClient("imap.gmail.com", 993, True, True)
+                client = New ImapClient(My.Settings.ImapHost, 993, True, True)
             End If
             firstStart = True
             stoptheprocess = False
@@ -305,7 +305,9 @@ Partial Public Class frmMain
         Data = ""
         Return matches
     End Function
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AllEmails = New List(Of String())
+        AllEmailLst = New List(Of String)
         TreeView1.SendToBack()
         Panel5.BringToFront()
         firstStart = False
@@ -330,11 +332,12 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If stoptheprocess = False Then
             Dim result As MsgBoxResult = MsgBox("Extractor is running, Do you want to stop and Exit?", MsgBoxStyle.YesNo)
             If result = MsgBoxResult.Yes Then
                 stoptheprocess = True
+                stopProcess = True
                 If client IsNot Nothing Then
                     If client.IsAuthenticated Then client.Logout()
                     If client.IsConnected Then client.Disconnect()
@@ -470,7 +473,7 @@ Partial Public Class frmMain
         Return SourceContains("get/license", userObj)
 
     End Function
-    Private Sub frmMain_Shown(sender As Object, e As EventArgs)
+    Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         frmLogIn = New loginForm()
 
         frmLogIn.ShowDialog()
@@ -548,15 +551,15 @@ Partial Public Class frmMain
         Process.Start(GlobalVariables.Help)
     End Sub
 
-    Private Sub mnuActivate_Click(sender As Object, e As EventArgs)
+    Private Sub mnuActivate_Click(sender As Object, e As EventArgs) Handles mnuActivate.Click
         BUY()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
         AboutBox1.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
 
         Try
             Process.Start(GlobalVariables.GmailHelp)
@@ -569,7 +572,8 @@ Partial Public Class frmMain
         Try
             'CHECKING INTERNET CONNECTION 
             Using client = New WebClient()
-                Using stream = client.OpenRead("http://www.google.com")
+                Using stream = client.OpenRead(My.Settings.ConnectionCheckUrl)
+
                     Return True
                 End Using
             End Using

@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.IO
 Imports ImapX
 Imports ImapX.Enums
 
@@ -260,9 +261,9 @@ Partial Public Class frmMain
             client.Disconnect()
         End If
         ' After this the client is never Nothing. It is a fresh, unconnected client for
-        ' imap.gmail.com on port 993, the IMAP-over-TLS port. The password is wiped so the next
+        ' the IMAP host setting on port 993, the IMAP-over-TLS port. The password is wiped so the next
         ' login needs it again.
-        client = New ImapClient("imap.gmail.com", 993, True, True)
+        client = New ImapClient(My.Settings.ImapHost, 993, True, True)
         btnGetFolders.Text = "Login"
         txtLogin.Enabled = True
         txtPassword.Enabled = True
@@ -312,12 +313,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnGetFolders_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnGetFolders_MouseHover(sender As Object, e As EventArgs) Handles btnGetFolders.MouseHover
         btnGetFolders.BackColor = Color.Firebrick
         btnGetFolders.ForeColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub btnGetFolders_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btnGetFolders_MouseLeave(sender As Object, e As EventArgs) Handles btnGetFolders.MouseLeave
 
         btnGetFolders.BackColor = Color.WhiteSmoke
         btnGetFolders.ForeColor = Color.Firebrick
@@ -345,12 +346,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub txtPassword_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtPassword_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPassword.KeyDown
         If e.KeyCode = Keys.Return Then
             loginProcess()
         End If
     End Sub
-    Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
         frmHistory.ShowDialog()
     End Sub
 
@@ -358,7 +359,7 @@ Partial Public Class frmMain
     ''' These three boxes act as one choice. Checking one unchecks the other two, and unchecking the
     ''' checked one turns it back on, so exactly one stays checked.
     ''' </summary>
-    Private Sub chkAllSeen_Click(sender As Object, e As EventArgs)
+    Private Sub chkAllSeen_Click(sender As Object, e As EventArgs) Handles chkAllSeen.Click
         If chkAllSeen.Checked Then
             chkSeen.Checked = False
             chkUnseen.Checked = False
@@ -367,7 +368,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub chkSeen_Click(sender As Object, e As EventArgs)
+    Private Sub chkSeen_Click(sender As Object, e As EventArgs) Handles chkSeen.Click
         If chkSeen.Checked Then
             chkAllSeen.Checked = False
             chkUnseen.Checked = False
@@ -376,7 +377,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub chkUnseen_Click(sender As Object, e As EventArgs)
+    Private Sub chkUnseen_Click(sender As Object, e As EventArgs) Handles chkUnseen.Click
         If chkUnseen.Checked Then
             chkAllSeen.Checked = False
             chkSeen.Checked = False
@@ -399,12 +400,131 @@ Partial Public Class frmMain
         Button1.PerformClick()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+
         Process.Start(GlobalVariables.UserDashboardURL)
     End Sub
 
     Private Sub SaveEmalListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveEmalListToolStripMenuItem.Click
         SavBtn.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Logs into the Gmail account in txtLogin and txtPassword, then enables the extraction
+    ''' controls and fills the label tree (three levels, as startWithEvent reads it).
+    ''' </summary>
+    Private Sub loginProcess()
+        loginID = txtLogin.Text
+        loginPass = txtPassword.Text
+        Panel3.Visible = True
+        Panel3.BringToFront()
+        Application.DoEvents()
+        Try
+            If client Is Nothing Then
+                client = New ImapClient(My.Settings.ImapHost, 993, True, True)
+            End If
+            If client.IsConnected = False Then client.Connect()
+            If client.IsAuthenticated = False Then
+                Try
+                    If client.Login(loginID, loginPass) = False Then
+                        MsgBox("Login Id or Password is incorrect")
+                        Exit Sub
+                    End If
+                Catch ex As Exception
+                    MsgBox("Login Id or Password is incorrect")
+                    Exit Sub
+                End Try
+            End If
+            For Each ctl In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
+                    optAll, optDraft, optInbox, optTrash, optSent, optSpam, optImportant, optFlagged, chkDuplicate, txtFilter, optLabels,
+                    StartEmailExtractorToolStripMenuItem, ClearEmailListToolStripMenuItem, FilterEmailsToolStripMenuItem, SaveEmalListToolStripMenuItem}
+                ctl.Enabled = True
+            Next
+            btnSelAllFolder.Enabled = optLabels.Checked
+            btnUnSelAllFolder.Enabled = optLabels.Checked
+            btnRefreshFolder.Enabled = optLabels.Checked
+            txtLogin.Enabled = False
+            txtPassword.Enabled = False
+            btnGetFolders.Text = "Logout"
+            TreeView1.Nodes.Clear()
+            For Each fld In client.Folders
+                Dim node As TreeNode = TreeView1.Nodes.Add(fld.Name, fld.Name)
+                For Each sfld In fld.SubFolders
+                    Dim snode As TreeNode = node.Nodes.Add(sfld.Name, sfld.Name)
+                    For Each ssfld In sfld.SubFolders
+                        snode.Nodes.Add(ssfld.Name, ssfld.Name)
+                    Next
+                Next
+            Next
+            TreeView1.Visible = optLabels.Checked
+            If chkSaveLogin.Checked Then
+                Directory.CreateDirectory(str)
+                File.WriteAllText(Path.Combine(str, loginID), New EncrypticDecryptic().Encrypt(loginPass))
+                If Not txtLogin.Items.Contains(loginID) Then txtLogin.Items.Add(loginID)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            Panel3.Visible = False
+        End Try
+    End Sub
+
+    ''' <summary>Puts the saved logins into txtLogin's list, and the newest into the boxes.</summary>
+    Private Sub retrivePass()
+        Dim cc As New EncrypticDecryptic
+        For Each f In Directory.GetFiles(str).OrderBy(Function(p) File.GetLastWriteTime(p))
+            txtLogin.Items.Add(Path.GetFileName(f))
+            txtLogin.Text = Path.GetFileName(f)
+            txtPassword.Text = cc.Decrypt(File.ReadAllText(f))
+        Next
+    End Sub
+
+    Private Sub btnGetFolders_Click(sender As Object, e As EventArgs) Handles btnGetFolders.Click
+        If btnGetFolders.Text = "Logout" Then
+            Button2_Click(sender, e)
+        Else
+            loginProcess()
+        End If
+    End Sub
+
+    Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
+        stopProcess = False
+        strSeen = If(chkSeen.Checked, "SEEN", If(chkUnseen.Checked, "UNSEEN", "ALL"))
+        pattern = "\s*,\s*"
+        frmP = New frmProcess()
+        mainThread = New Threading.Thread(AddressOf startWithEvent)
+        AddHandler frmP.Shown, Sub() mainThread.Start()
+        frmP.ShowDialog(Me)
+    End Sub
+
+    Private Sub updateProgress()
+        frmP.lblStatus.Text = statusProgress
+    End Sub
+
+    Private Sub CloseMe()
+        frmP.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Counts a parsed address and lists it unless it is excluded or, when duplicates are not
+    ''' wanted, listed already. Runs on the UI thread.
+    ''' </summary>
+    Private Sub AddItems(lst As ListView, address As String, field As String, folder As String)
+        If lst.InvokeRequired Then
+            lst.Invoke(New Action(Of ListView, String, String, String)(AddressOf AddItems), lst, address, field, folder)
+            Exit Sub
+        End If
+        totEmails += 1
+        lblTotal.Text = totEmails
+        If excludeString IsNot Nothing AndAlso excludeString.Any(Function(t) t.Length > 0 AndAlso address.IndexOf(t, StringComparison.OrdinalIgnoreCase) >= 0) Then Exit Sub
+        If chkDuplicate.Checked AndAlso lst.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(1).Text = address) Then Exit Sub
+        Dim item As ListViewItem = lst.Items.Add(CStr(lst.Items.Count + 1))
+        item.SubItems.Add(address)
+        item.SubItems.Add(field)
+        item.SubItems.Add(folder)
+        unqEmails += 1
+        lblUnique.Text = unqEmails
+        AllEmails.Add(New String() {address, field, folder})
     End Sub
 
     'Form overrides dispose to clean up the component list.
