@@ -270,10 +270,9 @@ Partial Public Class frmMain
                     End If
 
                     Try
-                        client.Folders.Inbox.Messages.Download(CStr(msg.UId), MessageFetchMode.BodyStructure Or MessageFetchMode.Body)
-                        With client.Folders.Inbox.Messages
-                            .Item(msgBodyCounter).Download(MessageFetchMode.BodyStructure Or MessageFetchMode.Body)
-                            Dim body As String = .Item(msgBodyCounter).Body.Text
+                        With msg
+                            .Download(MessageFetchMode.BodyStructure Or MessageFetchMode.Body)
+                            Dim body As String = .Body.Text
                             If body.Contains("@") Then
                                 Dim matches As MatchCollection = extractEmails(body)
                                 If matches IsNot Nothing Or matches.Count > 0 Then

@@ -96,7 +96,8 @@ Namespace ImapX
 
         Private ReadOnly known As New Dictionary(Of IMailFolder, Folder)
 
-        ''' <summary>One Folder for each server folder, so its downloaded Messages stay with it.</summary>
+        ''' <summary>One Folder for each server folder.</summary>
+
         Friend Function Wrap(inner As IMailFolder) As Folder
             If Not known.ContainsKey(inner) Then known(inner) = New Folder(Me, inner)
             Return known(inner)
@@ -186,7 +187,6 @@ Namespace ImapX
         Friend Sub New(client As ImapClient, inner As IMailFolder)
             Me.client = client
             Me.Inner = inner
-            Messages = New MessageCollection(Me)
         End Sub
 
         Public ReadOnly Property Name As String
@@ -202,8 +202,6 @@ Namespace ImapX
             End Get
         End Property
 
-        ''' <summary>Downloaded messages, added by Messages.Download.</summary>
-        Public ReadOnly Property Messages As MessageCollection
 
         Friend Sub EnsureOpen()
             If Not Inner.IsOpen Then Inner.Open(FolderAccess.ReadOnly)
@@ -221,27 +219,6 @@ Namespace ImapX
         End Function
     End Class
 
-    Public Class MessageCollection
-        Private ReadOnly folder As Folder
-        Private ReadOnly items As New List(Of Message)
-
-        Friend Sub New(folder As Folder)
-            Me.folder = folder
-        End Sub
-
-        ''' <summary>Adds the messages the query finds that are not here yet.</summary>
-        Public Sub Download(query As String, mode As MessageFetchMode)
-            For Each m In folder.Search(query, mode)
-                If Not items.Any(Function(i) i.UId = m.UId) Then items.Add(m)
-            Next
-        End Sub
-
-        Default Public ReadOnly Property Item(index As Integer) As Message
-            Get
-                Return items(index)
-            End Get
-        End Property
-    End Class
 
     Public Class MailAddress
         Public Property Address As String
