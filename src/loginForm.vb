@@ -6,6 +6,13 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Class loginForm
 
+    Private Sub loginForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Using regKey As RegistryKey = GlobalRegistry.OpenRegistry().OpenSubKey("User Info")
+            If regKey IsNot Nothing Then txtEmail.Text = CStr(regKey.GetValue("email"))
+        End Using
+    End Sub
+
+
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         Dim regKey As RegistryKey = Nothing
         Try
