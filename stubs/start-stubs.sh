@@ -12,14 +12,17 @@ dir=${1:-/tmp/gmail-stub}
 rm -rf "$dir" && mkdir -p "$dir/run" "$dir/state" "$dir/home"
 chmod 755 "$dir"
 
-# Local CA and a server certificate for localhost; Mono trusts the CA through cert-sync.
+# Local CA and a server certificate for localhost; Mono trusts the CA through cert-sync, which
+# keeps an older CA of the same name, so that one is removed first.
 openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj "/CN=Local Gmail stand-in CA" \
   -keyout "$dir/ca.key" -out "$dir/ca.crt" 2>/dev/null
 openssl req -newkey rsa:2048 -nodes -subj "/CN=localhost" -keyout "$dir/server.key" -out "$dir/server.csr" 2>/dev/null
 printf 'subjectAltName=DNS:localhost\nbasicConstraints=CA:FALSE\nextendedKeyUsage=serverAuth\n' > "$dir/ext.cnf"
 openssl x509 -req -in "$dir/server.csr" -CA "$dir/ca.crt" -CAkey "$dir/ca.key" -CAcreateserial -days 30 \
   -extfile "$dir/ext.cnf" -out "$dir/server.crt" 2>/dev/null
+rm -f "$HOME/.config/.mono/new-certs/Trust/$(openssl x509 -in "$dir/ca.crt" -noout -subject_hash).0"
 cert-sync --quiet --user "$dir/ca.crt" >/dev/null
+
 
 echo 'testuser@gmail.com:{PLAIN}testpass' > "$dir/passwd"
 chown -R 65534:65534 "$dir/home"

@@ -81,9 +81,6 @@ Public Module AppHost
         Return CType(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    Public Sub Click(form As Form, buttonName As String)
-        UiAsync(form, Sub() CType(Ctl(Of Control)(form, buttonName), IButtonControl).PerformClick())
-    End Sub
 
     Public Sub SetText(form As Form, name As String, text As String)
         Ui(form, Sub() Ctl(Of Control)(form, name).Text = text)
@@ -121,13 +118,15 @@ Public Module ControlActions
                  End Sub)
     End Sub
 
-    ''' <summary>Clicks a check box, radio button or link label without waiting.</summary>
-    Public Sub ClickAsync(form As Form, name As String)
+    ''' <summary>Clicks a control as a user does, without waiting (a click may open a modal window).</summary>
+    Public Sub Click(form As Form, name As String)
         UiAsync(form, Sub()
                           Dim target = Ctl(Of Control)(form, name)
                           Dim link = TryCast(target, LinkLabel)
                           If link IsNot Nothing Then
                               GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                          ElseIf TypeOf target Is IButtonControl Then
+                              CType(target, IButtonControl).PerformClick()
                           Else
                               GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
                           End If
@@ -135,7 +134,7 @@ Public Module ControlActions
     End Sub
 
     Public Sub ClickWait(form As Form, name As String)
-        ClickAsync(form, name)
+        Click(form, name)
         Ui(form, Sub()
                  End Sub)
     End Sub

@@ -25,7 +25,7 @@ Public Class AccountTests
     End Sub
 
     Private Function OpenSignup() As Form
-        ClickAsync(login, "linkLabel1")
+        Click(login, "linkLabel1")
         Return WaitForForm("signupForm")
     End Function
 
@@ -70,7 +70,7 @@ Public Class AccountTests
         Ui(signup, Sub() Ctl(Of TabControl)(signup, "TabControl1").SelectedIndex = 0)
         Click(signup, "btnSendOtp")
         Assert.That(AnswerMessage(), [Is].EqualTo("An OTP sent to your email Id : user@example.com"))
-        ClickAsync(signup, "linkLabel1")
+        Click(signup, "linkLabel1")
         Assert.That(AnswerMessage(), [Is].EqualTo("An OTP sent to your email Id : user@example.com"))
         SetText(signup, "txtCode", "654321")
         Click(signup, "btnCreateAccount")
