@@ -105,6 +105,7 @@ Public Module AppHost
         Dim text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
         Ui(box, Sub() box.DialogResult = answer)
         WaitClosed(box)
+        Thread.Sleep(300) ' lets the code that showed the box carry on before the test reads the result
         Return text
     End Function
 End Module
