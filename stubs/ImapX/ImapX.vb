@@ -94,17 +94,8 @@ Namespace ImapX
             End Get
         End Property
 
-        Private ReadOnly known As New Dictionary(Of IMailFolder, Folder)
-
-        ''' <summary>One Folder for each server folder.</summary>
-
-        Friend Function Wrap(inner As IMailFolder) As Folder
-            If Not known.ContainsKey(inner) Then known(inner) = New Folder(Me, inner)
-            Return known(inner)
-        End Function
-
         Friend Function GetSpecial(kind As SpecialFolder) As Folder
-            Return Wrap(Imap.GetFolder(kind))
+            Return New Folder(Me, Imap.GetFolder(kind))
         End Function
     End Class
 
@@ -116,7 +107,7 @@ Namespace ImapX
 
         Friend Sub New(client As ImapClient, folders As IEnumerable(Of IMailFolder))
             Me.client = client
-            items = folders.Select(AddressOf client.Wrap).ToList()
+            items = folders.Select(Function(f) New Folder(client, f)).ToList()
         End Sub
 
         Default Public ReadOnly Property Item(name As String) As Folder
@@ -129,7 +120,7 @@ Namespace ImapX
 
         Public ReadOnly Property Inbox As Folder
             Get
-                Return client.Wrap(client.Imap.Inbox)
+                Return New Folder(client, client.Imap.Inbox)
 
             End Get
         End Property
@@ -222,7 +213,6 @@ Namespace ImapX
 
     Public Class MailAddress
         Public Property Address As String
-        Public Property DisplayName As String
     End Class
 
     Public Class MessageBody
@@ -240,11 +230,6 @@ Namespace ImapX
             Me.id = id
         End Sub
 
-        Public ReadOnly Property UId As Long
-            Get
-                Return id.Id
-            End Get
-        End Property
 
         Public Property From As MailAddress
         Public Property [To] As New List(Of MailAddress)
@@ -273,7 +258,8 @@ Namespace ImapX
         End Sub
 
         Private Shared Function ToAddress(box As MimeKit.MailboxAddress) As MailAddress
-            Return New MailAddress With {.Address = box.Address, .DisplayName = box.Name}
+            Return New MailAddress With {.Address = box.Address}
+
         End Function
     End Class
 End Namespace
