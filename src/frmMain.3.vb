@@ -424,18 +424,12 @@ Partial Public Class frmMain
                 client = New ImapClient(My.Settings.ImapHost, 993, True, True)
             End If
             If client.IsConnected = False Then client.Connect()
-            If client.IsAuthenticated = False Then
-                Try
-                    If client.Login(loginID, loginPass) = False Then
-                        MsgBox("Login Id or Password is incorrect")
-                        Exit Sub
-                    End If
-                Catch ex As Exception
-                    MsgBox("Login Id or Password is incorrect")
-                    Exit Sub
-                End Try
+            If client.IsAuthenticated = False AndAlso client.Login(loginID, loginPass) = False Then
+                MsgBox("Login Id or Password is incorrect")
+                Exit Sub
             End If
-            For Each ctl In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
+            For Each ctl
+ In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
                     optAll, optDraft, optInbox, optTrash, optSent, optSpam, optImportant, optFlagged, chkDuplicate, txtFilter, optLabels,
                     StartEmailExtractorToolStripMenuItem, ClearEmailListToolStripMenuItem, FilterEmailsToolStripMenuItem, SaveEmalListToolStripMenuItem}
                 ctl.Enabled = True
