@@ -572,7 +572,6 @@ Partial Public Class frmMain
             'CHECKING INTERNET CONNECTION 
             Using client = New WebClient()
                 Using stream = client.OpenRead(My.Settings.ConnectionCheckUrl)
-
                     Return True
                 End Using
             End Using

@@ -401,7 +401,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
-
         Process.Start(GlobalVariables.UserDashboardURL)
     End Sub
 
@@ -428,8 +427,7 @@ Partial Public Class frmMain
                 MsgBox("Login Id or Password is incorrect")
                 Exit Sub
             End If
-            For Each ctl
- In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
+            For Each ctl In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
                     optAll, optDraft, optInbox, optTrash, optSent, optSpam, optImportant, optFlagged, chkDuplicate, txtFilter, optLabels,
                     StartEmailExtractorToolStripMenuItem, ClearEmailListToolStripMenuItem, FilterEmailsToolStripMenuItem, SaveEmalListToolStripMenuItem}
                 ctl.Enabled = True

@@ -12,7 +12,6 @@ Public Class loginForm
         End Using
     End Sub
 
-
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         Dim regKey As RegistryKey = Nothing
         Try
