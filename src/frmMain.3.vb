@@ -348,7 +348,10 @@ Partial Public Class frmMain
 
     Private Sub txtPassword_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPassword.KeyDown
         If e.KeyCode = Keys.Return Then
-            loginProcess()
+            ' The Return stays out of the box; the login waits until the key is done, or its DoEvents
+            ' would type the Return before SuppressKeyPress takes effect.
+            e.SuppressKeyPress = True
+            BeginInvoke(New MethodInvoker(AddressOf loginProcess))
         End If
     End Sub
     Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
