@@ -33,21 +33,25 @@ Public Class GmailTests
     Public Sub WrongPasswordIsRefusedAndExtractionStaysDisabled()
         SetText(MainForm, "txtLogin", "testuser@gmail.com")
         SetText(MainForm, "txtPassword", "wrong")
-        UiAsync(MainForm, Sub() Raise(MainForm, "txtPassword", "OnKeyDown", New KeyEventArgs(Keys.Return)))
+        Click(MainForm, "btnGetFolders")
         Assert.That(AnswerMessage(), [Is].EqualTo("Login Id or Password is incorrect"))
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnStart").Enabled), [Is].False)
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").Text), [Is].EqualTo("Login"))
     End Sub
 
     <Test, Order(2)>
-    Public Sub LoginFillsTheLabelTreeAndEnablesExtraction()
+    Public Sub EnterInThePasswordBoxLogsInFillsTheLabelTreeAndEnablesExtraction()
         Raise(MainForm, "btnGetFolders", "OnMouseHover", EventArgs.Empty)
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").BackColor), [Is].EqualTo(Drawing.Color.Firebrick))
         Raise(MainForm, "btnGetFolders", "OnMouseLeave", EventArgs.Empty)
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").BackColor), [Is].EqualTo(Drawing.Color.WhiteSmoke))
         SetText(MainForm, "txtPassword", "testpass")
         Ui(MainForm, Sub() Ctl(Of CheckBox)(MainForm, "chkSaveLogin").Checked = True)
-        Click(MainForm, "btnGetFolders")
+        Dim window = Ui(MainForm, Function()
+                                      Ctl(Of TextBox)(MainForm, "txtPassword").Focus()
+                                      Return MainForm.Handle.ToInt64()
+                                  End Function)
+        Diagnostics.Process.Start("xdotool", "windowfocus --sync " & window & " key Return").WaitForExit() ' a real key press, as a user's
         WaitUntil(Function() Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").Text) = "Logout", "the login")
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnStart").Enabled), [Is].True)
         Assert.That(Ui(MainForm, Function() Ctl(Of TextBox)(MainForm, "txtPassword").Enabled), [Is].False)
