@@ -932,7 +932,7 @@ Partial Class frmMain
         Me.txtPassword.BackColor = System.Drawing.SystemColors.Info
         Me.txtPassword.Dock = System.Windows.Forms.DockStyle.Fill
         Me.txtPassword.Location = New System.Drawing.Point(4, 79)
-        Me.txtPassword.Multiline = True
+        Me.txtPassword.Multiline = False
         Me.txtPassword.Name = "txtPassword"
         Me.txtPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtPassword.Size = New System.Drawing.Size(698, 23)

@@ -39,13 +39,27 @@ Public Class GmailTests
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").Text), [Is].EqualTo("Login"))
     End Sub
 
+    ''' <summary>What the password box draws while it holds text, as PNG bytes.</summary>
+    Private Shared Function PasswordBoxDraws(text As String) As Byte()
+        Return Ui(MainForm, Function()
+                                Dim box = Ctl(Of TextBox)(MainForm, "txtPassword")
+                                box.Text = text
+                                Using picture As New Drawing.Bitmap(box.Width, box.Height), stream As New IO.MemoryStream()
+                                    box.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, box.Width, box.Height))
+                                    picture.Save(stream, Drawing.Imaging.ImageFormat.Png)
+                                    Return stream.ToArray()
+                                End Using
+                            End Function)
+    End Function
+
     <Test, Order(2)>
     Public Sub EnterInThePasswordBoxLogsInFillsTheLabelTreeAndEnablesExtraction()
         Raise(MainForm, "btnGetFolders", "OnMouseHover", EventArgs.Empty)
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").BackColor), [Is].EqualTo(Drawing.Color.Firebrick))
         Raise(MainForm, "btnGetFolders", "OnMouseLeave", EventArgs.Empty)
         Assert.That(Ui(MainForm, Function() Ctl(Of Button)(MainForm, "btnGetFolders").BackColor), [Is].EqualTo(Drawing.Color.WhiteSmoke))
-        SetText(MainForm, "txtPassword", "testpass")
+        Dim mask = PasswordBoxDraws("********")
+        Assert.That(PasswordBoxDraws("testpass"), [Is].EqualTo(mask), "the password shows as its mask")
         Ui(MainForm, Sub() Ctl(Of CheckBox)(MainForm, "chkSaveLogin").Checked = True)
         Dim window = Ui(MainForm, Function()
                                       Ctl(Of TextBox)(MainForm, "txtPassword").Focus()
