@@ -137,16 +137,14 @@ Partial Public Class frmMain
 
         If frmFilter.CheckBox1.Checked = False Then
             For i As Integer = 0 To lsttmp.Count - 1
-                For j As Integer = 0 To arrContainsNot.Length - 1
-                    If Not lsttmp(i)(0).EndsWith(arrContainsNot(j)) Then
-                        lstMails.Items.Add(indxs + 1)
-                        lstMails.Items(indxs).SubItems.Add(lsttmp(i)(0))
-                        lstMails.Items(indxs).SubItems.Add(lsttmp(i)(1))
-                        lstMails.Items(indxs).SubItems.Add(lsttmp(i)(2))
-                        indxs += 1
-                        Exit For
-                    End If
-                Next
+                ' A row is kept only when it ends with none of the terms, so no terms keep every row.
+                If Not arrContainsNot.Any(Function(term) lsttmp(i)(0).EndsWith(term)) Then
+                    lstMails.Items.Add(indxs + 1)
+                    lstMails.Items(indxs).SubItems.Add(lsttmp(i)(0))
+                    lstMails.Items(indxs).SubItems.Add(lsttmp(i)(1))
+                    lstMails.Items(indxs).SubItems.Add(lsttmp(i)(2))
+                    indxs += 1
+                End If
             Next
         End If
     End Sub
