@@ -18,9 +18,10 @@ Partial Public Class signupForm
     End Sub
 
     Private Function SendOtp() As String
-        ' Only the e-mail is sent when requesting a code.
+        ' Only the e-mail is sent when requesting a code. This runs on the worker thread, so the box
+        ' is read on the UI thread.
         Dim user As New WebConnectClass.UserObj
-        user.Email = txtEmail.Text
+        txtEmail.Invoke(New MethodInvoker(Sub() user.Email = txtEmail.Text))
         Return WebConnectClass.SourceContains("create/user", user)
     End Function
 
@@ -62,13 +63,15 @@ Partial Public Class signupForm
         TabControl1.SelectedIndex = 1
         ' Lets the tab switch and the busy panel paint before the worker thread starts.
         Application.DoEvents()
+        Dim ui As SynchronizationContext = SynchronizationContext.Current
         Dim ts As New ThreadStart(Sub()
                                       source = SendOtp()
                                       ' Controls may only be touched on the UI thread, so the
-                                      ' result is handled through Invoke. Every outcome re-enables
-                                      ' the buttons and hides the busy panel before any message
-                                      ' box.
-                                      txtEmail.Invoke(New MethodInvoker(Sub()
+                                      ' result is handled through the UI thread's context, which
+                                      ' still runs it when the window was closed meanwhile. Every
+                                      ' outcome re-enables the buttons and hides the busy panel
+                                      ' before any message box.
+                                      ui.Send(Sub(state)
                                                                             panelOtp.Visible = False
                                                                             changeState(True)
                                                                             ' The WebException text is checked before "OK", so
@@ -85,9 +88,13 @@ Partial Public Class signupForm
                                                                                     Dim status As New WebConnectClass.MessageStatus
                                                                                     ' Any reply other than "OK" is read as a JSON
                                                                                     ' MessageStatus and its Data is shown. A Nothing
-                                                                                    ' result, as for an empty reply, falls back to the
-                                                                                    ' generic message.
-                                                                                    status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    ' result, as for an empty reply or one that is not
+                                                                                    ' JSON, falls back to the generic message.
+                                                                                    Try
+                                                                                        status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    Catch ex As JsonException
+                                                                                        status = Nothing
+                                                                                    End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
                                                                                     Else
@@ -96,7 +103,7 @@ Partial Public Class signupForm
                                                                                     TabControl1.SelectedIndex = 0
                                                                                 End If
                                                                             End If
-                                                                        End Sub))
+                                                                        End Sub, Nothing)
                                   End Sub)
         Dim t As New Thread(ts)
         ' A background thread does not keep the process alive if the window closes while a request
@@ -133,9 +140,10 @@ Partial Public Class signupForm
         source = ""
         label6.Text = "Creating User..."
         panelOtp.Visible = True
+        Dim ui As SynchronizationContext = SynchronizationContext.Current
         Dim ts As New ThreadStart(Sub()
                                       source = CreateUser()
-                                      txtEmail.Invoke(New MethodInvoker(Sub()
+                                      ui.Send(Sub(state)
                                                                             panelOtp.Visible = False
                                                                             changeState(True)
                                                                             ' A failed sign-up stays on the register tab, so the
@@ -151,7 +159,11 @@ Partial Public Class signupForm
                                                                                     registerTrialKey()
                                                                                 Else
                                                                                     Dim status As New WebConnectClass.MessageStatus
-                                                                                    status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    Try
+                                                                                        status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    Catch ex As JsonException
+                                                                                        status = Nothing
+                                                                                    End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
                                                                                     Else
@@ -159,7 +171,7 @@ Partial Public Class signupForm
                                                                                     End If
                                                                                 End If
                                                                             End If
-                                                                        End Sub))
+                                                                        End Sub, Nothing)
                                   End Sub)
         Dim t As New Thread(ts)
         t.IsBackground = True
@@ -168,13 +180,16 @@ Partial Public Class signupForm
     End Sub
     Private Function CreateUser() As String
         Dim user As New WebConnectClass.CreateUserObj
-        user.EmailId = txtEmail.Text
-        user.Password = txtPass1.Text
-        user.FullName = txtFullName.Text
-        ' Every account created here is sent as an active, ordinary user.
-        user.UserStatus = "Active"
-        user.UserType = "User"
-        user.Trialcode = txtCode.Text
+        ' This runs on the worker thread, so the boxes are read on the UI thread.
+        txtEmail.Invoke(New MethodInvoker(Sub()
+                                              user.EmailId = txtEmail.Text
+                                              user.Password = txtPass1.Text
+                                              user.FullName = txtFullName.Text
+                                              ' Every account created here is sent as an active, ordinary user.
+                                              user.UserStatus = "Active"
+                                              user.UserType = "User"
+                                              user.Trialcode = txtCode.Text
+                                          End Sub))
         Return WebConnectClass.SourceContains("signup/user", user)
     End Function
     ''' <summary>
@@ -242,9 +257,10 @@ Partial Public Class signupForm
         panelOtp.Visible = True
         Me.Height = 325
 
+        Dim ui As SynchronizationContext = SynchronizationContext.Current
         Dim ts As New ThreadStart(Sub()
                                       source = SendOtp()
-                                      txtEmail.Invoke(New MethodInvoker(Sub()
+                                      ui.Send(Sub(state)
                                                                             panelOtp.Visible = False
                                                                             changeState(True)
                                                                             If source.Contains("System.Net.WebException") Then
@@ -257,7 +273,11 @@ Partial Public Class signupForm
                                                                                 Else
 
                                                                                     Dim status As New WebConnectClass.MessageStatus
-                                                                                    status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    Try
+                                                                                        status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
+                                                                                    Catch ex As JsonException
+                                                                                        status = Nothing
+                                                                                    End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
                                                                                     Else
@@ -266,7 +286,7 @@ Partial Public Class signupForm
 
                                                                                 End If
                                                                             End If
-                                                                        End Sub))
+                                                                        End Sub, Nothing)
                                   End Sub)
         Dim t As New Thread(ts)
         t.IsBackground = True

@@ -10,13 +10,14 @@ Imports Microsoft.Win32
 Public Module AppHost
     Public ReadOnly Program As Assembly = GetType(GmailEmailAddressExtractor.frmMain).Assembly
     Public MainForm As Form
+    Public Settings As ApplicationSettingsBase
     Private appThread As Thread
 
     Public Sub Start()
-        Dim settings = CType(Program.GetType("GmailEmailAddressExtractor.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        settings("ImapHost") = "localhost"
-        settings("ConnectionCheckUrl") = "http://localhost:5095/"
-        settings("WebApiUrl") = "http://localhost:5095/"
+        Settings = CType(Program.GetType("GmailEmailAddressExtractor.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        Settings("ImapHost") = "localhost"
+        Settings("ConnectionCheckUrl") = "http://localhost:5095/"
+        Settings("WebApiUrl") = "http://localhost:5095/"
         Registry.CurrentUser.DeleteSubKeyTree("software\" & GmailEmailAddressExtractor.GlobalVariables.super_category, False)
         If IO.Directory.Exists(GmailEmailAddressExtractor.GlobalVariables.str) Then IO.Directory.Delete(GmailEmailAddressExtractor.GlobalVariables.str, True)
         Dim main = Program.GetType("GmailEmailAddressExtractor.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)

@@ -63,7 +63,45 @@ Public Class AccountTests
         WaitClosed(signup)
     End Sub
 
+    ''' <summary>Answers a request made to the web API that a test holds on port 5096 with body.</summary>
+    Private Shared Sub Answer(request As Threading.Tasks.Task(Of Net.HttpListenerContext), body As String)
+        Assert.That(request.Wait(30000), [Is].True, "a request from the sign-up form")
+        Dim bytes = Text.Encoding.UTF8.GetBytes(body)
+        request.Result.Response.OutputStream.Write(bytes, 0, bytes.Length)
+        request.Result.Response.Close()
+    End Sub
+
     <Test, Order(3)>
+    Public Sub SignupShowsARefusalThatIsNotJsonAndAReplyThatComesAfterItsWindowClosed()
+        Dim api As New Net.HttpListener()
+        api.Prefixes.Add("http://localhost:5096/")
+        api.Start()
+        Settings("WebApiUrl") = "http://localhost:5096/"
+        Try
+            Dim signup = OpenSignup()
+            FillSignup(signup, "user@example.com", "secret1", "123456")
+            Ui(signup, Sub() Ctl(Of TabControl)(signup, "TabControl1").SelectedIndex = 0)
+            Click(signup, "btnSendOtp")
+            Answer(api.GetContextAsync(), "<html>502 Bad Gateway</html>")
+            Assert.That(AnswerMessage(), [Is].EqualTo("Unable to connect, try again later."))
+            Ui(signup, Sub() Ctl(Of TabControl)(signup, "TabControl1").SelectedIndex = 1)
+            Click(signup, "btnCreateAccount")
+            Answer(api.GetContextAsync(), "<html>502 Bad Gateway</html>")
+            Assert.That(AnswerMessage(), [Is].EqualTo("Unable to connect, try again later."))
+            Click(signup, "linkLabel1")
+            Dim request = api.GetContextAsync()
+            Assert.That(request.Wait(30000), [Is].True, "the resend request")
+            Ui(signup, Sub() signup.Close())
+            WaitClosed(signup)
+            Answer(request, "{""Status"":""OK"",""Data"":""sent""}")
+            Assert.That(AnswerMessage(), [Is].EqualTo("An OTP sent to your email Id : user@example.com"))
+        Finally
+            Settings("WebApiUrl") = "http://localhost:5095/"
+            api.Close()
+        End Try
+    End Sub
+
+    <Test, Order(4)>
     Public Sub SignupWithTheSentCodeStoresTheAccount()
         Dim signup = OpenSignup()
         FillSignup(signup, "user@example.com", "secret1", "")
@@ -83,7 +121,7 @@ Public Class AccountTests
         End Using
     End Sub
 
-    <Test, Order(4)>
+    <Test, Order(5)>
     Public Sub LoginChecksTheStoredAccountThenTheLicenceCheckLeavesTheCopyUnregistered()
         SetText(login, "txtEmail", "user@example.com")
         SetText(login, "txtPassword", "wrong-password")
@@ -97,7 +135,7 @@ Public Class AccountTests
         Assert.That(GlobalVariables.IsRegistered, [Is].False)
     End Sub
 
-    <Test, Order(5)>
+    <Test, Order(6)>
     Public Sub ActivationIsRefusedAndTheCopyStaysUnregistered()
         ClickMenu("mnuActivate")
         Dim buy = WaitForForm("BuyForm")
