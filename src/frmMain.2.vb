@@ -368,7 +368,7 @@ Partial Public Class frmMain
                     If result = DialogResult.OK Then
                         If OutputFile.FileName.EndsWith(".txt") = True Then
                             fileNamE = OutputFile.FileName
-                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, True)
+                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
                             For Each item As ListViewItem In lstMails.Items
                                 sw.WriteLine(String.Format(item.SubItems(1).Text))
                             Next
@@ -376,7 +376,7 @@ Partial Public Class frmMain
                             MsgBox("Extracted Emails are saved successfully")
                         Else
                             fileNamE = OutputFile.FileName
-                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, True)
+                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
 
                             Dim sb As New StringBuilder()
                             For Each item As ListViewItem In lstMails.Items
@@ -403,7 +403,7 @@ Partial Public Class frmMain
                     Dim result As DialogResult = OutputFile.ShowDialog()
                     If result = DialogResult.OK Then
                         fileNamE = OutputFile.FileName
-                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, True)
+                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
                         For Each item As ListViewItem In lstMails.Items
                             sw.WriteLine(String.Format(item.SubItems(1).Text))
                         Next
@@ -416,7 +416,7 @@ Partial Public Class frmMain
                     Dim result As DialogResult = OutputFile.ShowDialog()
                     If result = DialogResult.OK Then
                         fileNamE = OutputFile.FileName
-                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, True)
+                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
 
                         Dim sb As New StringBuilder()
                         For Each item As ListViewItem In lstMails.Items
