@@ -26,6 +26,7 @@ Partial Public Class frmMain
             HiddenField = False
             If IsConnectionAvailable() = False Then
                 MsgBox("Internet connection not available." + vbCrLf + "Please restore Internet Connection and Try again!")
+                stoptheprocess = True
                 Exit Sub
             End If
             If client.IsConnected = False Then
@@ -45,10 +46,12 @@ Partial Public Class frmMain
                         End If
                     Else
                         MsgBox("Login Id or Password is incorrect")
+                        stoptheprocess = True
                         Exit Sub
                     End If
                 Catch ex As Exception
                     MsgBox("Login Id or Password is incorrect")
+                    stoptheprocess = True
                     Exit Sub
                 End Try
             End If
