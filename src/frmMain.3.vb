@@ -347,7 +347,7 @@ Partial Public Class frmMain
     Private Sub txtPassword_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPassword.KeyDown
         If e.KeyCode = Keys.Return Then
             ' The Return stays out of the box; the login waits until the key is done, or its DoEvents
-            ' would type the Return before SuppressKeyPress takes effect.
+            ' would handle the Return's character before SuppressKeyPress takes effect.
             e.SuppressKeyPress = True
             BeginInvoke(New MethodInvoker(AddressOf loginProcess))
         End If
