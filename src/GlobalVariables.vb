@@ -25,7 +25,7 @@ Public Module GlobalVariables
     Public Const GmailHelp As String = "https://support.google.com/mail/answer/7126229"
 
     ''' <summary>The folder the saved Gmail logins are kept in.</summary>
-    Public ReadOnly str As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), ProductRegistryKey, "Logins")
+    Public ReadOnly LoginsFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), ProductRegistryKey, "Logins")
 
     ''' <summary>The first value WMI gives for the property, or "" where there is no WMI.</summary>
     Private Function ReadWmi(wmiClass As String, wmiProperty As String) As String

@@ -24,10 +24,10 @@ Partial Class frmFilter
         Me.label2 = New System.Windows.Forms.Label()
         Me.txtNotContains = New System.Windows.Forms.TextBox()
         Me.btnFilter = New System.Windows.Forms.Button()
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.chkEndsWith = New System.Windows.Forms.CheckBox()
+        Me.txtEndsWith = New System.Windows.Forms.TextBox()
         Me.label3 = New System.Windows.Forms.Label()
-        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.txtNotEndsWith = New System.Windows.Forms.TextBox()
         Me.btnEndsWith = New System.Windows.Forms.Button()
         Me.btnRemoveFilter = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -70,21 +70,21 @@ Partial Class frmFilter
         Me.btnFilter.TabIndex = 2
         Me.btnFilter.Text = "Filter"
         '
-        'CheckBox1
+        'chkEndsWith
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(12, 142)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.TabIndex = 3
-        Me.CheckBox1.Text = "Emails ending with :"
+        Me.chkEndsWith.AutoSize = True
+        Me.chkEndsWith.Location = New System.Drawing.Point(12, 142)
+        Me.chkEndsWith.Name = "chkEndsWith"
+        Me.chkEndsWith.TabIndex = 3
+        Me.chkEndsWith.Text = "Emails ending with :"
         '
-        'TextBox1
+        'txtEndsWith
         '
-        Me.TextBox1.Location = New System.Drawing.Point(12, 166)
-        Me.TextBox1.Multiline = True
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(200, 60)
-        Me.TextBox1.TabIndex = 4
+        Me.txtEndsWith.Location = New System.Drawing.Point(12, 166)
+        Me.txtEndsWith.Multiline = True
+        Me.txtEndsWith.Name = "txtEndsWith"
+        Me.txtEndsWith.Size = New System.Drawing.Size(200, 60)
+        Me.txtEndsWith.TabIndex = 4
         '
         'label3
         '
@@ -93,13 +93,13 @@ Partial Class frmFilter
         Me.label3.Name = "label3"
         Me.label3.Text = "Emails not ending with :"
         '
-        'TextBox2
+        'txtNotEndsWith
         '
-        Me.TextBox2.Location = New System.Drawing.Point(230, 166)
-        Me.TextBox2.Multiline = True
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(200, 60)
-        Me.TextBox2.TabIndex = 5
+        Me.txtNotEndsWith.Location = New System.Drawing.Point(230, 166)
+        Me.txtNotEndsWith.Multiline = True
+        Me.txtNotEndsWith.Name = "txtNotEndsWith"
+        Me.txtNotEndsWith.Size = New System.Drawing.Size(200, 60)
+        Me.txtNotEndsWith.TabIndex = 5
         '
         'btnEndsWith
         '
@@ -125,10 +125,10 @@ Partial Class frmFilter
         Me.Controls.Add(Me.label2)
         Me.Controls.Add(Me.txtNotContains)
         Me.Controls.Add(Me.btnFilter)
-        Me.Controls.Add(Me.CheckBox1)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.chkEndsWith)
+        Me.Controls.Add(Me.txtEndsWith)
         Me.Controls.Add(Me.label3)
-        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.txtNotEndsWith)
         Me.Controls.Add(Me.btnEndsWith)
         Me.Controls.Add(Me.btnRemoveFilter)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -146,10 +146,10 @@ Partial Class frmFilter
     Friend WithEvents label2 As System.Windows.Forms.Label
     Friend WithEvents txtNotContains As System.Windows.Forms.TextBox
     Friend WithEvents btnFilter As System.Windows.Forms.Button
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents chkEndsWith As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEndsWith As System.Windows.Forms.TextBox
     Friend WithEvents label3 As System.Windows.Forms.Label
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNotEndsWith As System.Windows.Forms.TextBox
     Friend WithEvents btnEndsWith As System.Windows.Forms.Button
     Friend WithEvents btnRemoveFilter As System.Windows.Forms.Button
 End Class

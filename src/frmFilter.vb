@@ -6,7 +6,7 @@ Public Class frmFilter
     End Sub
 
     Private Sub btnEndsWith_Click(sender As Object, e As EventArgs) Handles btnEndsWith.Click
-        frmMain.email()
+        frmMain.FilterEndsWith()
     End Sub
 
     Private Sub btnRemoveFilter_Click(sender As Object, e As EventArgs) Handles btnRemoveFilter.Click

@@ -313,7 +313,7 @@ Partial Public Class frmMain
         TreeView1.SendToBack()
         Panel5.BringToFront()
         firstStart = False
-        If Directory.Exists(str) Then
+        If Directory.Exists(LoginsFolder) Then
             retrivePass()
         End If
     End Sub

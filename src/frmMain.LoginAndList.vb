@@ -96,11 +96,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the list from the current rows. When CheckBox1 is checked, only addresses ending
-    ''' with one of the TextBox1 terms are kept, so an empty term list keeps no row. TextBox2 is
-    ''' read before being blanked.
+    ''' Rebuilds the list from the current rows. When chkEndsWith is checked, only addresses ending
+    ''' with one of the txtEndsWith terms are kept, so an empty term list keeps no row.
+    ''' txtNotEndsWith is read before being blanked.
     ''' </summary>
-    Sub email()
+    Sub FilterEndsWith()
         Dim lsttmp As New List(Of String())
         AllEmailLst.Clear()
         For i As Integer = 0 To lstMails.Items.Count - 1
@@ -109,19 +109,19 @@ Partial Public Class frmMain
 
         lstMails.Items.Clear()
 
-        Dim strContains As String = frmFilter.TextBox1.Text
-        Dim strContainsNot As String = frmFilter.TextBox2.Text
+        Dim strEndsWith As String = frmFilter.txtEndsWith.Text
+        Dim strNotEndsWith As String = frmFilter.txtNotEndsWith.Text
 
-        frmFilter.TextBox2.Text = ""
+        frmFilter.txtNotEndsWith.Text = ""
 
         Dim delimiter() As String = New String() {",", " ", Chr(13) & Chr(10), Chr(13), Chr(10)}
-        Dim arrContains() As String = strContains.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
-        Dim arrContainsNot() As String = strContainsNot.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+        Dim arrEndsWith() As String = strEndsWith.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
+        Dim arrNotEndsWith() As String = strNotEndsWith.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
         Dim indxs As Integer = 0
-        If frmFilter.CheckBox1.Checked = True Then
+        If frmFilter.chkEndsWith.Checked = True Then
             For i As Integer = 0 To lsttmp.Count - 1
-                For j As Integer = 0 To arrContains.Length - 1
-                    If lsttmp(i)(0).EndsWith(arrContains(j)) Then
+                For j As Integer = 0 To arrEndsWith.Length - 1
+                    If lsttmp(i)(0).EndsWith(arrEndsWith(j)) Then
                         lstMails.Items.Add(indxs + 1)
                         lstMails.Items(indxs).SubItems.Add(lsttmp(i)(0))
                         lstMails.Items(indxs).SubItems.Add(lsttmp(i)(1))
@@ -135,10 +135,10 @@ Partial Public Class frmMain
             Next
         End If
 
-        If frmFilter.CheckBox1.Checked = False Then
+        If frmFilter.chkEndsWith.Checked = False Then
             For i As Integer = 0 To lsttmp.Count - 1
                 ' A row is kept only when it ends with none of the terms, so no terms keep every row.
-                If Not arrContainsNot.Any(Function(term) lsttmp(i)(0).EndsWith(term)) Then
+                If Not arrNotEndsWith.Any(Function(term) lsttmp(i)(0).EndsWith(term)) Then
                     lstMails.Items.Add(indxs + 1)
                     lstMails.Items(indxs).SubItems.Add(lsttmp(i)(0))
                     lstMails.Items(indxs).SubItems.Add(lsttmp(i)(1))
@@ -451,8 +451,8 @@ Partial Public Class frmMain
             Next
             TreeView1.Visible = optLabels.Checked
             If chkSaveLogin.Checked Then
-                Directory.CreateDirectory(str)
-                File.WriteAllText(Path.Combine(str, loginID), New EncrypticDecryptic().Encrypt(loginPass))
+                Directory.CreateDirectory(LoginsFolder)
+                File.WriteAllText(Path.Combine(LoginsFolder, loginID), New EncrypticDecryptic().Encrypt(loginPass))
                 If Not txtLogin.Items.Contains(loginID) Then txtLogin.Items.Add(loginID)
             End If
         Catch ex As Exception
@@ -465,7 +465,7 @@ Partial Public Class frmMain
     ''' <summary>Puts the saved logins into txtLogin's list, and the newest into the boxes.</summary>
     Private Sub retrivePass()
         Dim cc As New EncrypticDecryptic
-        For Each f In Directory.GetFiles(str).OrderBy(Function(p) File.GetLastWriteTime(p))
+        For Each f In Directory.GetFiles(LoginsFolder).OrderBy(Function(p) File.GetLastWriteTime(p))
             txtLogin.Items.Add(Path.GetFileName(f))
             txtLogin.Text = Path.GetFileName(f)
             txtPassword.Text = cc.Decrypt(File.ReadAllText(f))

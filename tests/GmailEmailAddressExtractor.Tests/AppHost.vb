@@ -19,7 +19,7 @@ Public Module AppHost
         Settings("ConnectionCheckUrl") = "http://localhost:5095/"
         Settings("WebApiUrl") = "http://localhost:5095/"
         Registry.CurrentUser.DeleteSubKeyTree("software\" & GmailEmailAddressExtractor.GlobalVariables.super_category, False)
-        If IO.Directory.Exists(GmailEmailAddressExtractor.GlobalVariables.str) Then IO.Directory.Delete(GmailEmailAddressExtractor.GlobalVariables.str, True)
+        If IO.Directory.Exists(GmailEmailAddressExtractor.GlobalVariables.LoginsFolder) Then IO.Directory.Delete(GmailEmailAddressExtractor.GlobalVariables.LoginsFolder, True)
         Dim main = Program.GetType("GmailEmailAddressExtractor.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
         appThread = New Thread(Sub() main.Invoke(Nothing, New Object() {New String() {}}))
         appThread.SetApartmentState(ApartmentState.STA)

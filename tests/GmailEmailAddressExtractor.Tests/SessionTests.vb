@@ -32,7 +32,7 @@ Public Class SessionTests
         Click(history, "btnClear")
         Assert.That(AnswerMessage(DialogResult.Yes), [Is].EqualTo("Do you want to clear the saved login details?"))
         Assert.That(Ui(history, Function() Ctl(Of ListBox)(history, "lstHistory").Items.Count), [Is].EqualTo(0))
-        Assert.That(IO.Directory.Exists(GlobalVariables.str), [Is].False)
+        Assert.That(IO.Directory.Exists(GlobalVariables.LoginsFolder), [Is].False)
         Assert.That(Ui(MainForm, Function() Ctl(Of ComboBox)(MainForm, "txtLogin").Items.Count), [Is].EqualTo(0))
         Click(history, "btnClose")
         WaitClosed(history)
