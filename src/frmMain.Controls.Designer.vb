@@ -47,7 +47,7 @@ Partial Class frmMain
     Friend WithEvents btnRefreshFolder As System.Windows.Forms.Button
     Friend WithEvents btnUnSelAllFolder As System.Windows.Forms.Button
     Friend WithEvents btnSelAllFolder As System.Windows.Forms.Button
-    Private WithEvents Button1 As System.Windows.Forms.Button
+    Private WithEvents btnFilter As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

@@ -22,11 +22,11 @@ Partial Public Class frmMain
                 client = New ImapClient(My.Settings.ImapHost, 993, True, True)
             End If
             firstStart = True
-            stoptheprocess = False
+            processStopped = False
             HiddenField = False
             If IsConnectionAvailable() = False Then
                 MsgBox("Internet connection not available." + vbCrLf + "Please restore Internet Connection and Try again!")
-                stoptheprocess = True
+                processStopped = True
                 Exit Sub
             End If
             If client.IsConnected = False Then
@@ -46,12 +46,12 @@ Partial Public Class frmMain
                         End If
                     Else
                         MsgBox("Login Id or Password is incorrect")
-                        stoptheprocess = True
+                        processStopped = True
                         Exit Sub
                     End If
                 Catch ex As Exception
                     MsgBox("Login Id or Password is incorrect")
-                    stoptheprocess = True
+                    processStopped = True
                     Exit Sub
                 End Try
             End If
@@ -74,36 +74,36 @@ Partial Public Class frmMain
             If txtFilter.Text.Length > 3 Then
                 excludeString = Regex.Split(txtFilter.Text, pattern)
             End If
-            Dim foldrname As String = ""
+            Dim folderName As String = ""
             Dim curMsgs As ImapX.Message() = Nothing
             If optLabels.Checked = False Then
 
                 If optAll.Checked Then
-                    foldrname = strSeen
+                    folderName = strSeen
                     curMsgs = client.Folders.All.Search(strSeen, MessageFetchMode.None)
                 ElseIf optInbox.Checked Then
-                    foldrname = "Inbox"
+                    folderName = "Inbox"
                     curMsgs = client.Folders.Inbox.Search(strSeen, MessageFetchMode.None)
                 ElseIf optSent.Checked Then
-                    foldrname = "Sent"
+                    folderName = "Sent"
                     curMsgs = client.Folders("[Gmail]").SubFolders("Sent Mail").Search(strSeen, MessageFetchMode.None)
                 ElseIf optDraft.Checked Then
-                    foldrname = "Drafts"
+                    folderName = "Drafts"
                     curMsgs = client.Folders.Drafts.Search(strSeen, MessageFetchMode.None)
                 ElseIf optTrash.Checked Then
-                    foldrname = "Trash"
+                    folderName = "Trash"
                     curMsgs = client.Folders.Trash.Search(strSeen, MessageFetchMode.None)
                 ElseIf optSpam.Checked Then
-                    foldrname = "Spam"
+                    folderName = "Spam"
                     curMsgs = client.Folders.Junk.Search(strSeen, MessageFetchMode.None)
                 ElseIf optFlagged.Checked Then
-                    foldrname = "Flagged"
+                    folderName = "Flagged"
                     curMsgs = client.Folders.Flagged.Search(strSeen, MessageFetchMode.None)
                 ElseIf optImportant.Checked Then
-                    foldrname = "Important"
+                    folderName = "Important"
                     curMsgs = client.Folders.Important.Search(strSeen, MessageFetchMode.None)
                 End If
-                fetchEmails(curMsgs, foldrname)
+                fetchEmails(curMsgs, folderName)
             Else
                 Dim flagLabels As Boolean = False
                 client.Behavior.FolderTreeBrowseMode = FolderTreeBrowseMode.Full
@@ -116,8 +116,8 @@ Partial Public Class frmMain
                             flagLabels = True
                             Try
                                 curMsgs = client.Folders(node.Name).Search(strSeen, MessageFetchMode.None)
-                                foldrname = node.Name
-                                fetchEmails(curMsgs, foldrname)
+                                folderName = node.Name
+                                fetchEmails(curMsgs, folderName)
                             Catch ex As Exception
                             End Try
                         End If
@@ -130,8 +130,8 @@ Partial Public Class frmMain
                                     flagLabels = True
                                     Try
                                         curMsgs = client.Folders(node.Name).SubFolders(node1.Name).Search(strSeen, MessageFetchMode.None)
-                                        foldrname = node1.Name
-                                        fetchEmails(curMsgs, foldrname)
+                                        folderName = node1.Name
+                                        fetchEmails(curMsgs, folderName)
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -141,8 +141,8 @@ Partial Public Class frmMain
                                             flagLabels = True
                                             Try
                                                 curMsgs = client.Folders(node.Name).SubFolders(node1.Name).SubFolders(CHILDnode.Name).Search(strSeen, MessageFetchMode.None)
-                                                foldrname = CHILDnode.Name
-                                                fetchEmails(curMsgs, foldrname)
+                                                folderName = CHILDnode.Name
+                                                fetchEmails(curMsgs, folderName)
                                             Catch ex As Exception
                                             End Try
                                         End If
@@ -181,10 +181,10 @@ Partial Public Class frmMain
             Else
                 frmP.Close()
             End If
-            If stoptheprocess = False Then
+            If processStopped = False Then
                 System.Windows.Forms.MessageBox.Show("Process has been Completed", "Gmail Email Address Extractor", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly)
             End If
-            stoptheprocess = True
+            processStopped = True
         End Try
     End Sub
 
@@ -307,19 +307,19 @@ Partial Public Class frmMain
         Data = ""
         Return matches
     End Function
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AllEmails = New List(Of String())
         AllEmailLst = New List(Of String)
         TreeView1.SendToBack()
         Panel5.BringToFront()
         firstStart = False
         If Directory.Exists(LoginsFolder) Then
-            retrivePass()
+            retrievePass()
         End If
     End Sub
 
     Private Sub btnStop_Click(sender As Object, e As EventArgs)
-        stoptheprocess = True
+        processStopped = True
     End Sub
 
     Private Sub btnHide_Click(sender As Object, e As EventArgs)
@@ -334,11 +334,11 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If stoptheprocess = False Then
+    Private Sub frmMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If processStopped = False Then
             Dim result As MsgBoxResult = MsgBox("Extractor is running, Do you want to stop and Exit?", MsgBoxStyle.YesNo)
             If result = MsgBoxResult.Yes Then
-                stoptheprocess = True
+                processStopped = True
                 stopProcess = True
                 If client IsNot Nothing Then
                     If client.IsAuthenticated Then client.Logout()
@@ -363,23 +363,23 @@ Partial Public Class frmMain
     Public Sub savetheemails()
         If IsRegistered = True Then
             Dim OutputFile As New SaveFileDialog
-            Dim fileNamE As String = ""
+            Dim fileName As String = ""
             If lstMails.Items.Count > 0 Then
                 If ChkBoxTxt.Checked = False And ChkBoxCSV.Checked = False Then
                     OutputFile.Filter = "Excel Document(*.csv)|*.csv|Text Document (*.txt)|*.txt"
                     Dim result As DialogResult = OutputFile.ShowDialog()
                     If result = DialogResult.OK Then
                         If OutputFile.FileName.EndsWith(".txt") = True Then
-                            fileNamE = OutputFile.FileName
-                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
+                            fileName = OutputFile.FileName
+                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, False)
                             For Each item As ListViewItem In lstMails.Items
                                 sw.WriteLine(String.Format(item.SubItems(1).Text))
                             Next
                             sw.Close()
                             MsgBox("Extracted Emails are saved successfully")
                         Else
-                            fileNamE = OutputFile.FileName
-                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
+                            fileName = OutputFile.FileName
+                            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, False)
 
                             Dim sb As New StringBuilder()
                             For Each item As ListViewItem In lstMails.Items
@@ -405,8 +405,8 @@ Partial Public Class frmMain
                     OutputFile.Filter = "Text Document (*.txt)|*.txt"
                     Dim result As DialogResult = OutputFile.ShowDialog()
                     If result = DialogResult.OK Then
-                        fileNamE = OutputFile.FileName
-                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
+                        fileName = OutputFile.FileName
+                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, False)
                         For Each item As ListViewItem In lstMails.Items
                             sw.WriteLine(String.Format(item.SubItems(1).Text))
                         Next
@@ -418,8 +418,8 @@ Partial Public Class frmMain
                     OutputFile.Filter = "Excel Document(*.csv)|*.csv"
                     Dim result As DialogResult = OutputFile.ShowDialog()
                     If result = DialogResult.OK Then
-                        fileNamE = OutputFile.FileName
-                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileNamE, False)
+                        fileName = OutputFile.FileName
+                        Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fileName, False)
 
                         Dim sb As New StringBuilder()
                         For Each item As ListViewItem In lstMails.Items
@@ -561,7 +561,7 @@ Partial Public Class frmMain
         AboutBox1.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub HowToUseGmailAccountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HowToUseGmailAccountToolStripMenuItem.Click
 
         Try
             Process.Start(GlobalVariables.GmailHelp)

@@ -201,18 +201,18 @@ Partial Public Class frmMain
 
         ' Counts the include terms tried before the first hit. It only reaches strContains.Length
         ' when no term matched.
-        Dim NoseContains As Integer = 0
+        Dim missedTerms As Integer = 0
         For Each filterValue In strContains
             If email.IndexOf(filterValue) >= 0 Then
                 Exit For
             End If
-            NoseContains += 1
+            missedTerms += 1
         Next
 
         ' The Length check is needed because an empty include list leaves the count at 0, which
         ' equals Length 0. Without it every address would be rejected when no include terms are
         ' given.
-        If (strContains.Length > 0 And NoseContains = strContains.Length) Then
+        If (strContains.Length > 0 And missedTerms = strContains.Length) Then
             Return False
         End If
 
@@ -249,7 +249,7 @@ Partial Public Class frmMain
         lstMails.Text = "0"
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter.Click
         frmFilter.ShowDialog()
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class frmMain
         btnUnSelAllFolder.Enabled = False
         btnRefreshFolder.Enabled = False
         btnClearEmails.Enabled = False
-        Button1.Enabled = False
+        btnFilter.Enabled = False
         SavBtn.Enabled = False
         ChkBoxCSV.Enabled = False
         ChkBoxTxt.Enabled = False
@@ -398,10 +398,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FilterEmailsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FilterEmailsToolStripMenuItem.Click
-        Button1.PerformClick()
+        btnFilter.PerformClick()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub UserDashboardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserDashboardToolStripMenuItem.Click
         Process.Start(GlobalVariables.UserDashboardURL)
     End Sub
 
@@ -428,7 +428,7 @@ Partial Public Class frmMain
                 MsgBox("Login Id or Password is incorrect")
                 Exit Sub
             End If
-            For Each ctl In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, Button1, SavBtn, ChkBoxCSV, ChkBoxTxt,
+            For Each ctl In New Object() {btnStart, chkMessage, chkBcc, chkCc, chkTo, chkFrom, btnClearEmails, btnFilter, SavBtn, ChkBoxCSV, ChkBoxTxt,
                     optAll, optDraft, optInbox, optTrash, optSent, optSpam, optImportant, optFlagged, chkDuplicate, txtFilter, optLabels,
                     StartEmailExtractorToolStripMenuItem, ClearEmailListToolStripMenuItem, FilterEmailsToolStripMenuItem, SaveEmalListToolStripMenuItem}
                 ctl.Enabled = True
@@ -463,7 +463,7 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>Puts the saved logins into txtLogin's list, and the newest into the boxes.</summary>
-    Private Sub retrivePass()
+    Private Sub retrievePass()
         Dim cc As New EncrypticDecryptic
         For Each f In Directory.GetFiles(LoginsFolder).OrderBy(Function(p) File.GetLastWriteTime(p))
             txtLogin.Items.Add(Path.GetFileName(f))

@@ -86,7 +86,7 @@ Partial Class frmMain
         Me.TableLayoutPanel4 = New System.Windows.Forms.TableLayoutPanel()
         Me.Panel8 = New System.Windows.Forms.Panel()
         Me.btnClearEmails = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnFilter = New System.Windows.Forms.Button()
         Me.Panel9 = New System.Windows.Forms.Panel()
         Me.SavBtn = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
@@ -101,7 +101,7 @@ Partial Class frmMain
         Me.ClearHistoryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HowToUseGmailAccountToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuActivate = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
@@ -112,7 +112,7 @@ Partial Class frmMain
         Me.Panel7 = New System.Windows.Forms.Panel()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UserDashboardToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TableLayoutPanel2.SuspendLayout()
         Me.panelFolder.SuspendLayout()
         Me.TableLayoutPanel3.SuspendLayout()
@@ -1048,7 +1048,7 @@ Partial Class frmMain
         'Panel8
         '
         Me.Panel8.Controls.Add(Me.btnClearEmails)
-        Me.Panel8.Controls.Add(Me.Button1)
+        Me.Panel8.Controls.Add(Me.btnFilter)
         Me.Panel8.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel8.Location = New System.Drawing.Point(0, 0)
         Me.Panel8.Margin = New System.Windows.Forms.Padding(0)
@@ -1070,19 +1070,19 @@ Partial Class frmMain
         Me.btnClearEmails.Text = "Clear Email List"
         Me.btnClearEmails.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnFilter
         '
-        Me.Button1.Enabled = False
-        Me.Button1.Font = New System.Drawing.Font("Segoe UI Semibold", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Image = My.Resources.Resources.filter_16x16
-        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button1.Location = New System.Drawing.Point(179, 7)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(5)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(184, 31)
-        Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Filter Emails"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnFilter.Enabled = False
+        Me.btnFilter.Font = New System.Drawing.Font("Segoe UI Semibold", 10.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnFilter.Image = My.Resources.Resources.filter_16x16
+        Me.btnFilter.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnFilter.Location = New System.Drawing.Point(179, 7)
+        Me.btnFilter.Margin = New System.Windows.Forms.Padding(5)
+        Me.btnFilter.Name = "btnFilter"
+        Me.btnFilter.Size = New System.Drawing.Size(184, 31)
+        Me.btnFilter.TabIndex = 9
+        Me.btnFilter.Text = "Filter Emails"
+        Me.btnFilter.UseVisualStyleBackColor = True
         '
         'Panel9
         '
@@ -1181,7 +1181,7 @@ Partial Class frmMain
         '
         'ToolToolStripMenuItem
         '
-        Me.ToolToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.ToolStripMenuItem2, Me.ToolStripMenuItem1, Me.ToolStripSeparator4, Me.mnuActivate, Me.ToolStripSeparator5, Me.AboutToolStripMenuItem})
+        Me.ToolToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.UserDashboardToolStripMenuItem, Me.HowToUseGmailAccountToolStripMenuItem, Me.ToolStripSeparator4, Me.mnuActivate, Me.ToolStripSeparator5, Me.AboutToolStripMenuItem})
         Me.ToolToolStripMenuItem.Name = "ToolToolStripMenuItem"
         Me.ToolToolStripMenuItem.Size = New System.Drawing.Size(50, 20)
         Me.ToolToolStripMenuItem.Text = "Tool"
@@ -1192,11 +1192,11 @@ Partial Class frmMain
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(262, 26)
         Me.HelpToolStripMenuItem.Text = "Help"
         '
-        'ToolStripMenuItem1
+        'HowToUseGmailAccountToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(262, 26)
-        Me.ToolStripMenuItem1.Text = "How to Use Gmail Account"
+        Me.HowToUseGmailAccountToolStripMenuItem.Name = "HowToUseGmailAccountToolStripMenuItem"
+        Me.HowToUseGmailAccountToolStripMenuItem.Size = New System.Drawing.Size(262, 26)
+        Me.HowToUseGmailAccountToolStripMenuItem.Text = "How to Use Gmail Account"
         '
         'ToolStripSeparator4
         '
@@ -1284,11 +1284,11 @@ Partial Class frmMain
         Me.Label5.Size = New System.Drawing.Size(34, 31)
         Me.Label5.TabIndex = 74
         '
-        'ToolStripMenuItem2
+        'UserDashboardToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(262, 26)
-        Me.ToolStripMenuItem2.Text = "User Dashboard"
+        Me.UserDashboardToolStripMenuItem.Name = "UserDashboardToolStripMenuItem"
+        Me.UserDashboardToolStripMenuItem.Size = New System.Drawing.Size(262, 26)
+        Me.UserDashboardToolStripMenuItem.Text = "User Dashboard"
         '
         'frmMain
         '

@@ -24,7 +24,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' A class-level Dim is Private, and the flag starts as False.
     ''' </summary>
-    Dim stoptheprocess As Boolean
+    Dim processStopped As Boolean
 
 	''' <summary>
 	''' Declared without New, so it stays Nothing until some code creates the list.
@@ -38,7 +38,7 @@ Partial Public Class frmMain
     ''' </summary>
     Friend stopProcess As Boolean
 
-    Private chnagelabel As String
+    Private changeLabel As String
 
     ''' <summary>
     ''' Also Object-typed, so any arithmetic on these counts is resolved at run time rather than
@@ -73,7 +73,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HowToUseGmailAccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuActivate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
@@ -117,6 +117,6 @@ Partial Public Class frmMain
     Friend WithEvents optHeader As System.Windows.Forms.RadioButton
     Friend WithEvents optMinimal As System.Windows.Forms.RadioButton
     Friend WithEvents optBasic As System.Windows.Forms.RadioButton
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserDashboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

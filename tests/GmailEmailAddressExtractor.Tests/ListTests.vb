@@ -10,7 +10,7 @@ Public Class ListTests
     <Test, Order(1)>
     Public Sub FilterEmailsContainsNotContainsStacksAndRemoveFilterRestores()
         Extract("optInbox")
-        Click(MainForm, "Button1")
+        Click(MainForm, "btnFilter")
         Dim filter = WaitForForm("frmFilter")
         SetText(filter, "txtContains", "example")
         ClickWait(filter, "btnFilter")
@@ -29,7 +29,7 @@ Public Class ListTests
 
     <Test, Order(2)>
     Public Sub EndsWithKeepsOrDropsTheEndings()
-        Click(MainForm, "Button1")
+        Click(MainForm, "btnFilter")
         Dim filter = WaitForForm("frmFilter")
         Ui(filter, Sub() Ctl(Of CheckBox)(filter, "chkEndsWith").Checked = True)
         SetText(filter, "txtEndsWith", ".org")
