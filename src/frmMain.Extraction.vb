@@ -12,7 +12,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Public Sub startWithEvent()
-        Dim HiddenField As Boolean
         Try
             AllEmails.Clear()
             msgBodyCounter = 0
@@ -23,7 +22,6 @@ Partial Public Class frmMain
             End If
             firstStart = True
             processStopped = False
-            HiddenField = False
             If IsConnectionAvailable() = False Then
                 MsgBox("Internet connection not available." + vbCrLf + "Please restore Internet Connection and Try again!")
                 processStopped = True
@@ -70,7 +68,6 @@ Partial Public Class frmMain
                 client.Behavior.MessageFetchMode = MessageFetchMode.Headers
 
             End If
-            Dim currentOp As Long = 1
             If txtFilter.Text.Length > 3 Then
                 excludeString = Regex.Split(txtFilter.Text, pattern)
             End If
@@ -189,12 +186,8 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub fetchEmails(ByVal messages As ImapX.Message(), ByVal folderID As String)
-        Dim msgEmailsCounter As Integer = 0
-        Dim msgEmailsRemaining As Integer
         Dim msg As ImapX.Message
-        Dim emailCount As Integer = messages.Count()
-        msgEmailsRemaining = emailCount - 1
-        For index As Integer = msgEmailsRemaining To 0 Step -1
+        For index As Integer = messages.Count() - 1 To 0 Step -1
             Try
                 msg = messages(index)
                 If stopProcess = True Then
@@ -304,7 +297,6 @@ Partial Public Class frmMain
         If Data.Length > 0 Then
             matches = Regex.Matches(Data, regexp, RegexOptions.IgnoreCase)
         End If
-        Data = ""
         Return matches
     End Function
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load

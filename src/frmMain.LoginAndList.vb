@@ -172,7 +172,6 @@ Partial Public Class frmMain
         Dim delimiter() As String = New String() {",", " ", Chr(13) & Chr(10), Chr(13), Chr(10)}
         Dim arrContains() As String = frmFilter.txtContains.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
         Dim arrContainsNot() As String = frmFilter.txtNotContains.Text.Split(delimiter, StringSplitOptions.RemoveEmptyEntries)
-        Dim lst As New List(Of String)
 
         Dim indx As Integer = 0
 
@@ -187,8 +186,6 @@ Partial Public Class frmMain
                 lstMails.Items(indx).SubItems.Add(lsttmp(i)(2))
                 indx += 1
             End If
-
-            Continue For
         Next
 
     End Sub

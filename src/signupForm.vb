@@ -85,7 +85,7 @@ Partial Public Class signupForm
                                                                                     MessageBox.Show("An OTP sent to your email Id : " + txtEmail.Text)
                                                                                     txtCode.Focus()
                                                                                 Else
-                                                                                    Dim status As New WebConnectClass.MessageStatus
+                                                                                    Dim status As WebConnectClass.MessageStatus
                                                                                     ' Any reply other than "OK" is read as a JSON
                                                                                     ' MessageStatus and its Data is shown. A Nothing
                                                                                     ' result, as for an empty reply or one that is not
@@ -158,7 +158,7 @@ Partial Public Class signupForm
                                                                                     ' details and then closes the form.
                                                                                     registerTrialKey()
                                                                                 Else
-                                                                                    Dim status As New WebConnectClass.MessageStatus
+                                                                                    Dim status As WebConnectClass.MessageStatus
                                                                                     Try
                                                                                         status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
                                                                                     Catch ex As JsonException
@@ -272,7 +272,7 @@ Partial Public Class signupForm
 
                                                                                 Else
 
-                                                                                    Dim status As New WebConnectClass.MessageStatus
+                                                                                    Dim status As WebConnectClass.MessageStatus
                                                                                     Try
                                                                                         status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
                                                                                     Catch ex As JsonException
