@@ -151,8 +151,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Narrows the rows currently shown, not AllEmails, so filters applied one after another stack.
-    ''' Kept rows are renumbered from 1. On Error Resume Next makes any runtime error carry on with
-    ''' the next statement.
+    ''' Kept rows are renumbered from 1.
     ''' </summary>
     Sub FilterEmails()
         On Error Resume Next
@@ -219,8 +218,7 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' Restores every row from AllEmails and blanks both filter boxes. The boxes are cleared before
-    ''' On Error Resume Next, so errors there are not skipped.
+    ''' Restores every row from AllEmails and blanks both filter boxes.
     ''' </summary>
     Sub removeFilter()
         frmFilter.txtContains.Text = ""
@@ -230,9 +228,6 @@ Partial Public Class frmMain
         Dim lst As New List(Of ListViewItem)
         Dim i As Integer = 0
         For Each v In AllEmails
-
-            ' The row number is built into a local list and added with one AddRange, rather than
-            ' one Add per row.
             lst.Add(New ListViewItem(i + 1))
             lst(i).SubItems.Add(v(0))
             lst(i).SubItems.Add(v(1))
@@ -251,7 +246,6 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub logout()
-        ' AndAlso keeps IsConnected from being read when client is Nothing.
         If client IsNot Nothing AndAlso client.IsConnected = True Then
             client.Disconnect()
         End If

@@ -1,5 +1,4 @@
 Imports System.Management
-Imports System.Uri
 Imports ImapX
 Imports ImapX.Enums
 
@@ -7,10 +6,6 @@ Imports ImapX.Enums
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Typed as Object, so every use is late-bound and a type mismatch shows up only at run time;
-    ''' under Option Strict On such uses would not compile.
-    ''' </summary>
     Private firstStart As Object
 
     Private startLoop As Object
@@ -21,29 +16,16 @@ Partial Public Class frmMain
 
     Private selected_Radiobox As String
 
-    ''' <summary>
-    ''' A class-level Dim is Private, and the flag starts as False.
-    ''' </summary>
     Dim processStopped As Boolean
 
-	''' <summary>
-	''' Declared without New, so it stays Nothing until some code creates the list.
-	''' </summary>
 	Dim AllEmails As List(Of String())
 
     Private mainThread As Threading.Thread
 
-    ''' <summary>
-    ''' Friend, so other types in the same assembly can read or set it, not just this form.
-    ''' </summary>
     Friend stopProcess As Boolean
 
     Private changeLabel As String
 
-    ''' <summary>
-    ''' Also Object-typed, so any arithmetic on these counts is resolved at run time rather than
-    ''' checked by the compiler.
-    ''' </summary>
     Private totEmails As Object
     Private unqEmails As Object
 
@@ -53,19 +35,10 @@ Partial Public Class frmMain
     Private frmP As frmProcess
     Private statusProgress As String
     Private strSeen As String
-    ''' <summary>
-    ''' Starts at zero, since the field has no initializer.
-    ''' </summary>
     Private msgBodyCounter As Integer
     Private frmLogIn As loginForm
     Private source As String
-    ''' <summary>
-    ''' Starts as False until set.
-    ''' </summary>
     Private startApp As Boolean
-    ''' <summary>
-    ''' Also declared without New, so it is Nothing until assigned.
-    ''' </summary>
     Private AllEmailLst As List(Of String)
 
     ''' <summary>
@@ -93,11 +66,6 @@ Partial Public Class frmMain
     Friend WithEvents txtLogin As System.Windows.Forms.ComboBox
     Friend WithEvents Panel13 As System.Windows.Forms.Panel
     Friend WithEvents btnGetFolders As System.Windows.Forms.Button
-
-    ''' <summary>
-    ''' Declared without a namespace, unlike its neighbours, so it depends on the project's
-    ''' namespace imports to resolve.
-    ''' </summary>
     Friend WithEvents chkSaveLogin As CheckBox
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
