@@ -27,8 +27,8 @@ Partial Class signupForm
         Me.label6 = New System.Windows.Forms.Label()
         Me.label8 = New System.Windows.Forms.Label()
         Me.txtCode = New System.Windows.Forms.TextBox()
-        Me.button2 = New System.Windows.Forms.Button()
-        Me.linkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.btnClose = New System.Windows.Forms.Button()
+        Me.lnkResendOtp = New System.Windows.Forms.LinkLabel()
         Me.btnCreateAccount = New System.Windows.Forms.Button()
         Me.label2 = New System.Windows.Forms.Label()
         Me.textBox2 = New System.Windows.Forms.TextBox()
@@ -102,31 +102,31 @@ Partial Class signupForm
         Me.txtCode.Size = New System.Drawing.Size(557, 29)
         Me.txtCode.TabIndex = 3
         '
-        'button2
+        'btnClose
         '
-        Me.button2.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.button2.ForeColor = System.Drawing.Color.White
-        Me.button2.Location = New System.Drawing.Point(173, 247)
-        Me.button2.Margin = New System.Windows.Forms.Padding(4)
-        Me.button2.Name = "button2"
-        Me.button2.Size = New System.Drawing.Size(187, 43)
-        Me.button2.TabIndex = 6
-        Me.button2.Text = "Close"
-        Me.button2.UseVisualStyleBackColor = False
+        Me.btnClose.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.btnClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnClose.ForeColor = System.Drawing.Color.White
+        Me.btnClose.Location = New System.Drawing.Point(173, 247)
+        Me.btnClose.Margin = New System.Windows.Forms.Padding(4)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(187, 43)
+        Me.btnClose.TabIndex = 6
+        Me.btnClose.Text = "Close"
+        Me.btnClose.UseVisualStyleBackColor = False
         '
-        'linkLabel1
+        'lnkResendOtp
         '
-        Me.linkLabel1.AutoSize = True
-        Me.linkLabel1.Font = New System.Drawing.Font("Segoe UI Semibold", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.linkLabel1.LinkColor = System.Drawing.Color.SteelBlue
-        Me.linkLabel1.Location = New System.Drawing.Point(13, 259)
-        Me.linkLabel1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.linkLabel1.Name = "linkLabel1"
-        Me.linkLabel1.Size = New System.Drawing.Size(102, 23)
-        Me.linkLabel1.TabIndex = 5
-        Me.linkLabel1.TabStop = True
-        Me.linkLabel1.Text = "Resend OTP"
+        Me.lnkResendOtp.AutoSize = True
+        Me.lnkResendOtp.Font = New System.Drawing.Font("Segoe UI Semibold", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lnkResendOtp.LinkColor = System.Drawing.Color.SteelBlue
+        Me.lnkResendOtp.Location = New System.Drawing.Point(13, 259)
+        Me.lnkResendOtp.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnkResendOtp.Name = "lnkResendOtp"
+        Me.lnkResendOtp.Size = New System.Drawing.Size(102, 23)
+        Me.lnkResendOtp.TabIndex = 5
+        Me.lnkResendOtp.TabStop = True
+        Me.lnkResendOtp.Text = "Resend OTP"
         '
         'btnCreateAccount
         '
@@ -280,9 +280,9 @@ Partial Class signupForm
         '
         Me.groupBox2.BackColor = System.Drawing.Color.WhiteSmoke
         Me.groupBox2.Controls.Add(Me.txtCode)
-        Me.groupBox2.Controls.Add(Me.button2)
+        Me.groupBox2.Controls.Add(Me.btnClose)
         Me.groupBox2.Controls.Add(Me.label2)
-        Me.groupBox2.Controls.Add(Me.linkLabel1)
+        Me.groupBox2.Controls.Add(Me.lnkResendOtp)
         Me.groupBox2.Controls.Add(Me.btnCreateAccount)
         Me.groupBox2.Controls.Add(Me.lblCode)
         Me.groupBox2.Controls.Add(Me.txtPass2)
@@ -386,8 +386,8 @@ Partial Class signupForm
     Private WithEvents panelOtp As System.Windows.Forms.Panel
     Private WithEvents label6 As System.Windows.Forms.Label
     Private WithEvents txtCode As System.Windows.Forms.TextBox
-    Private WithEvents button2 As System.Windows.Forms.Button
-    Private WithEvents linkLabel1 As System.Windows.Forms.LinkLabel
+    Private WithEvents btnClose As System.Windows.Forms.Button
+    Private WithEvents lnkResendOtp As System.Windows.Forms.LinkLabel
     Private WithEvents btnCreateAccount As System.Windows.Forms.Button
     Private WithEvents label2 As System.Windows.Forms.Label
     Private WithEvents textBox2 As System.Windows.Forms.TextBox

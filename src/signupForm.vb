@@ -43,8 +43,8 @@ Partial Public Class signupForm
     Private Sub changeState(val As Boolean)
         btnCreateAccount.Enabled = val
         btnSendOtp.Enabled = val
-        button2.Enabled = val
-        linkLabel1.Enabled = val
+        btnClose.Enabled = val
+        lnkResendOtp.Enabled = val
     End Sub
     Private Sub btnSendOtp_Click(sender As Object, e As EventArgs) Handles btnSendOtp.Click
 
@@ -242,7 +242,7 @@ Partial Public Class signupForm
     ''' <summary>
     ''' Same request as Send OTP, but it stays on the register tab, even on failure.
     ''' </summary>
-    Private Sub linkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles linkLabel1.LinkClicked
+    Private Sub lnkResendOtp_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkResendOtp.LinkClicked
 
         If Not IsValidEmail(txtEmail.Text) Then
             MessageBox.Show("Please enter valid email.")
@@ -293,7 +293,7 @@ Partial Public Class signupForm
         t.Start()
     End Sub
 
-    Private Sub button2_Click(sender As Object, e As EventArgs) Handles button2.Click
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 End Class

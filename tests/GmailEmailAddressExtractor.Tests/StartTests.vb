@@ -59,7 +59,7 @@ Public Class AccountTests
         FillSignup(signup, "never@example.com", "secret1", "123456")
         Assert.That(CreateAccount(signup), [Is].EqualTo("No code was sent to this email. Please send the code first."))
         Ui(signup, Sub() Ctl(Of TabControl)(signup, "TabControl1").SelectedIndex = 1)
-        Click(signup, "button2")
+        Click(signup, "btnClose")
         WaitClosed(signup)
     End Sub
 
@@ -88,7 +88,7 @@ Public Class AccountTests
             Click(signup, "btnCreateAccount")
             Answer(api.GetContextAsync(), "<html>502 Bad Gateway</html>")
             Assert.That(AnswerMessage(), [Is].EqualTo("Unable to connect, try again later."))
-            Click(signup, "linkLabel1")
+            Click(signup, "lnkResendOtp")
             Dim request = api.GetContextAsync()
             Assert.That(request.Wait(30000), [Is].True, "the resend request")
             Ui(signup, Sub() signup.Close())
@@ -108,7 +108,7 @@ Public Class AccountTests
         Ui(signup, Sub() Ctl(Of TabControl)(signup, "TabControl1").SelectedIndex = 0)
         Click(signup, "btnSendOtp")
         Assert.That(AnswerMessage(), [Is].EqualTo("An OTP sent to your email Id : user@example.com"))
-        Click(signup, "linkLabel1")
+        Click(signup, "lnkResendOtp")
         Assert.That(AnswerMessage(), [Is].EqualTo("An OTP sent to your email Id : user@example.com"))
         SetText(signup, "txtCode", "654321")
         Click(signup, "btnCreateAccount")
