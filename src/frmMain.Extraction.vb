@@ -133,12 +133,12 @@ Partial Public Class frmMain
                                     End Try
                                 End If
                                 If node1.Nodes.Count > 0 Then
-                                    For Each CHILDnode As TreeNode In node1.Nodes
-                                        If CHILDnode.Checked Then
+                                    For Each childNode As TreeNode In node1.Nodes
+                                        If childNode.Checked Then
                                             flagLabels = True
                                             Try
-                                                curMsgs = client.Folders(node.Name).SubFolders(node1.Name).SubFolders(CHILDnode.Name).Search(strSeen, MessageFetchMode.None)
-                                                folderName = CHILDnode.Name
+                                                curMsgs = client.Folders(node.Name).SubFolders(node1.Name).SubFolders(childNode.Name).Search(strSeen, MessageFetchMode.None)
+                                                folderName = childNode.Name
                                                 fetchEmails(curMsgs, folderName)
                                             Catch ex As Exception
                                             End Try
