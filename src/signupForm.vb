@@ -93,7 +93,6 @@ Partial Public Class signupForm
                                                                                     Try
                                                                                         status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
                                                                                     Catch ex As JsonException
-                                                                                        status = Nothing
                                                                                     End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
@@ -162,7 +161,6 @@ Partial Public Class signupForm
                                                                                     Try
                                                                                         status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
                                                                                     Catch ex As JsonException
-                                                                                        status = Nothing
                                                                                     End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
@@ -276,7 +274,6 @@ Partial Public Class signupForm
                                                                                     Try
                                                                                         status = JsonConvert.DeserializeObject(Of WebConnectClass.MessageStatus)(source)
                                                                                     Catch ex As JsonException
-                                                                                        status = Nothing
                                                                                     End Try
                                                                                     If status IsNot Nothing Then
                                                                                         MessageBox.Show(status.Data)
